@@ -32,10 +32,9 @@ Public Class Form1Tests
         Dim messages As New List(Of String)
         Dim answer As New Timer With {.Interval = 200}
         AddHandler answer.Tick, Sub()
-                                    For Each dialog As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                    For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(open) open IsNot form).ToList()
                                         Dim buttons As IEnumerable(Of Button) = dialog.Controls.OfType(Of Button)()
-                                        If dialog Is form Then
-                                        ElseIf dialog.Controls.OfType(Of ComboBox)().Any() Then
+                                        If dialog.Controls.OfType(Of ComboBox)().Any() Then
                                             If fileName IsNot Nothing Then dialog.Controls.OfType(Of ComboBox)().First(Function(box) box.Text = "").Text = fileName
                                             buttons.First(Function(button) button.Text = If(fileName Is Nothing, "Cancel", "Open")).PerformClick()
                                         Else
