@@ -29,6 +29,7 @@ Public Class Form1
         processToRun.Start()
         ' This blocks the UI thread, so the form stays unresponsive until the converter exits.
         processToRun.WaitForExit()
+        processToRun.Dispose()
 
     End Sub
 
@@ -42,9 +43,10 @@ Public Class Form1
             ' Dir returns an empty string for a missing file, so the message shows only when the
             ' file exists.
             If Dir(OpenFileDialog1.FileName) <> "" Then MsgBox("File is correct: " & OpenFileDialog1.FileName, MsgBoxStyle.Information)
+            CUEtxt.Text = OpenFileDialog1.FileName
         End If
 
-        CUEtxt.Text = OpenFileDialog1.FileName
+        OpenFileDialog1.Dispose()
 
     End Sub
 

@@ -63,10 +63,10 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub BrowseCancelEmptiesField()
+    Public Sub BrowseCancelKeepsChosenCue()
         Field().Text = cue
         Assert.Empty(Browse(Nothing))
-        Assert.Equal("", Field().Text)
+        Assert.Equal(cue, Field().Text)
     End Sub
 
 End Class
