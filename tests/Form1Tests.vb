@@ -34,8 +34,9 @@ Public Class Form1Tests
         AddHandler answer.Tick, Sub()
                                     For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(open) open IsNot form).ToList()
                                         Dim buttons As IEnumerable(Of Button) = dialog.Controls.OfType(Of Button)()
-                                        If dialog.Controls.OfType(Of ComboBox)().Any() Then
-                                            If fileName IsNot Nothing Then dialog.Controls.OfType(Of ComboBox)().First(Function(box) box.Text = "").Text = fileName
+                                        Dim boxes As IEnumerable(Of ComboBox) = dialog.Controls.OfType(Of ComboBox)()
+                                        If boxes.Any() Then
+                                            If fileName IsNot Nothing Then boxes.First(Function(box) box.Text = "").Text = fileName
                                             buttons.First(Function(button) button.Text = If(fileName Is Nothing, "Cancel", "Open")).PerformClick()
                                         Else
                                             messages.Add(CStr(dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog)))
