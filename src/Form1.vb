@@ -4,7 +4,6 @@ Public Class Form1
     Private Sub btnConvert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConvert.Click
 
         Dim cuepaths As String = CUEtxt.Text
-        Dim username As String = Environment.UserName
         '
         'Extract CUE2POPS.exe from resources and save in root app folder
         '
