@@ -3,7 +3,7 @@ Imports System.IO
 Public Class Form1
     Private Sub btnConvert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConvert.Click
 
-        Dim cuepaths As String = CUEtxt.Text
+        Dim cuePath As String = CUEtxt.Text
         '
         'Extract CUE2POPS.exe from resources and save in root app folder
         '
@@ -21,7 +21,7 @@ Public Class Form1
         '
         Dim processToRun As Process = New Process
         ' Quoting the path keeps a cue path containing spaces as one argument to the converter.
-        processToRun.StartInfo = New System.Diagnostics.ProcessStartInfo(CUE2PopsPath, """" & cuepaths & """")
+        processToRun.StartInfo = New System.Diagnostics.ProcessStartInfo(CUE2PopsPath, """" & cuePath & """")
         processToRun.StartInfo.CreateNoWindow = False
         processToRun.StartInfo.UseShellExecute = False
         processToRun.StartInfo.RedirectStandardOutput = False
